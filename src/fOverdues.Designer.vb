@@ -43,6 +43,7 @@ Partial Class fOverDues
         '
         'tmrRun
         '
+        Me.tmrRun.Enabled = True
         Me.tmrRun.Interval = 1800000
         '
         'bMenu

@@ -178,7 +178,7 @@ Namespace My
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.Configuration.SpecialSettingAttribute(Global.System.Configuration.SpecialSetting.WebServiceUrl),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("http://192.168.10.21/Reporting/SiloFunctions.asmx")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("http://localhost:8089/Reporting/SiloFunctions.asmx")>  _
         Public ReadOnly Property ValroVia_ReportService_SiloFunctions() As String
             Get
                 Return CType(Me("ValroVia_ReportService_SiloFunctions"),String)
