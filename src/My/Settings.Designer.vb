@@ -118,8 +118,8 @@ Namespace My
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("Provider=SQLOLEDB.1;Password=<password>;Persist Security Info=True;User ID="& _ 
-            "sa;Initial Catalog=PelleRio;Data Source=.\NEXUS")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Provider=SQLOLEDB.1;Integrated Security=SSPI;Persist Security Info=False;Initia"& _ 
+            "l Catalog=PelleRio;Data Source=.\NEXUS")>  _
         Public Property ConnectionStrig() As String
             Get
                 Return CType(Me("ConnectionStrig"),String)
