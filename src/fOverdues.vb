@@ -11,7 +11,7 @@ Public Class fOverDues
     ''' <summary>
     ''' Closing this form also closes fNode.
     ''' </summary>
-    Private Sub fTaskListMenu_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub fOverDues_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
         fNode.Close()
     End Sub
 
