@@ -23,23 +23,23 @@ Partial Class fOverDues
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
         Me.components = New System.ComponentModel.Container()
-        Me.bApply = New System.Windows.Forms.Button()
+        Me.bReports = New System.Windows.Forms.Button()
         Me.tmrRun = New System.Windows.Forms.Timer(Me.components)
         Me.bMenu = New System.Windows.Forms.Button()
         Me.tmrHide = New System.Windows.Forms.Timer(Me.components)
         Me.NotifyIcon1 = New System.Windows.Forms.NotifyIcon(Me.components)
-        Me.Button1 = New System.Windows.Forms.Button()
+        Me.bPatrols = New System.Windows.Forms.Button()
         Me.SuspendLayout()
         '
-        'bApply
+        'bReports
         '
-        Me.bApply.Font = New System.Drawing.Font("Comic Sans MS", 7.0!, System.Drawing.FontStyle.Bold)
-        Me.bApply.Location = New System.Drawing.Point(2, 1)
-        Me.bApply.Name = "bApply"
-        Me.bApply.Size = New System.Drawing.Size(197, 23)
-        Me.bApply.TabIndex = 2
-        Me.bApply.Text = "RUN SILO REPORTS"
-        Me.bApply.UseVisualStyleBackColor = True
+        Me.bReports.Font = New System.Drawing.Font("Comic Sans MS", 7.0!, System.Drawing.FontStyle.Bold)
+        Me.bReports.Location = New System.Drawing.Point(2, 1)
+        Me.bReports.Name = "bReports"
+        Me.bReports.Size = New System.Drawing.Size(197, 23)
+        Me.bReports.TabIndex = 2
+        Me.bReports.Text = "RUN SILO REPORTS"
+        Me.bReports.UseVisualStyleBackColor = True
         '
         'tmrRun
         '
@@ -63,24 +63,24 @@ Partial Class fOverDues
         Me.NotifyIcon1.Text = "NotifyIcon1"
         Me.NotifyIcon1.Visible = True
         '
-        'Button1
+        'bPatrols
         '
-        Me.Button1.Font = New System.Drawing.Font("Comic Sans MS", 7.0!, System.Drawing.FontStyle.Bold)
-        Me.Button1.Location = New System.Drawing.Point(2, 23)
-        Me.Button1.Name = "Button1"
-        Me.Button1.Size = New System.Drawing.Size(197, 23)
-        Me.Button1.TabIndex = 4
-        Me.Button1.Text = "RUN SILO PATROLS"
-        Me.Button1.UseVisualStyleBackColor = True
+        Me.bPatrols.Font = New System.Drawing.Font("Comic Sans MS", 7.0!, System.Drawing.FontStyle.Bold)
+        Me.bPatrols.Location = New System.Drawing.Point(2, 23)
+        Me.bPatrols.Name = "bPatrols"
+        Me.bPatrols.Size = New System.Drawing.Size(197, 23)
+        Me.bPatrols.TabIndex = 4
+        Me.bPatrols.Text = "RUN SILO PATROLS"
+        Me.bPatrols.UseVisualStyleBackColor = True
         '
         'fOverdues
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(214, 46)
-        Me.Controls.Add(Me.Button1)
+        Me.Controls.Add(Me.bPatrols)
         Me.Controls.Add(Me.bMenu)
-        Me.Controls.Add(Me.bApply)
+        Me.Controls.Add(Me.bReports)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
         Me.Name = "fOverDues"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.Manual
@@ -89,10 +89,10 @@ Partial Class fOverDues
 
     End Sub
 
-    Friend WithEvents bApply As Button
+    Friend WithEvents bReports As Button
     Friend WithEvents tmrRun As Timer
     Friend WithEvents bMenu As Button
     Friend WithEvents tmrHide As Timer
     Friend WithEvents NotifyIcon1 As NotifyIcon
-    Friend WithEvents Button1 As Button
+    Friend WithEvents bPatrols As Button
 End Class

@@ -21,7 +21,7 @@ Public Class fOverDues
     ''' <summary>
     ''' The run happens in fNode's handler, which receives this form's button as sender.
     ''' </summary>
-    Private Sub bApply_Click(sender As Object, e As EventArgs) Handles bApply.Click
+    Private Sub bReports_Click(sender As Object, e As EventArgs) Handles bReports.Click
         fNode.btnRunSiloReports_Click(sender, e)
     End Sub
 
@@ -50,7 +50,7 @@ Public Class fOverDues
     End Sub
 
 
-    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
+    Private Sub bPatrols_Click(sender As Object, e As EventArgs) Handles bPatrols.Click
         fNode.btnRunSiloPatrols_Click(sender, e)
     End Sub
 End Class

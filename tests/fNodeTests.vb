@@ -31,13 +31,13 @@ Public Class fNodeTests
 
     <Fact>
     Public Sub RunSiloReportsOnOverDues()
-        Forms.fOverDues.bApply.PerformClick()
+        Forms.fOverDues.bReports.PerformClick()
         AssertRun("Overdues", "/Silo/Overdues", "Site = " & Settings.Site, "NoticeWindow = " & Settings.NoticeWindow, "Tolerance = " & Settings.Tolerance)
     End Sub
 
     <Fact>
     Public Sub RunSiloPatrolsOnOverDues()
-        Forms.fOverDues.Button1.PerformClick()
+        Forms.fOverDues.bPatrols.PerformClick()
         AssertRun("Patrols", "/Silo/Patrols", "Site = " & Settings.Site, "FailedStartWindow = " & Settings.FailedStartWindow, "FailedPatrolWindow = " & Settings.FailedPatrolWindow)
     End Sub
 
@@ -46,13 +46,13 @@ Public Class fNodeTests
         Dim Site As String = Settings.Site, Logged As Integer = Service.LogLines().Length
         Settings.Site = ""
         Try
-            Forms.fOverDues.bApply.PerformClick()
+            Forms.fOverDues.bReports.PerformClick()
         Finally
             Settings.Site = Site
         End Try
         Assert.Equal("Parameter 'Site' has no value", LastLine())
         Assert.Equal(Logged, Service.LogLines().Length)
-        Forms.fOverDues.bApply.PerformClick()
+        Forms.fOverDues.bReports.PerformClick()
         Assert.Equal(Logged + 1, Service.LogLines().Length)
     End Sub
 
